@@ -140,23 +140,23 @@ Public Class MainFRM
                     ' throws and the outer Catch marks the row "Failed" before Ghostscript runs.
                     My.Computer.FileSystem.RenameFile(FileName, ModifiedSourceFile)
                     ' Failure paths below rename this file back to LvItem.Text.
-                    SourceFile = path & "\" & ModifiedSourceFile
+                    SourceFile = System.IO.Path.Combine(path, ModifiedSourceFile)
 
                     ' 2.target  will be in same source with same name
-                    TargetFile = PublicVars.PDF_OutPutDirectory & "\" & LvItem.Text
+                    TargetFile = System.IO.Path.Combine(PublicVars.PDF_OutPutDirectory, LvItem.Text)
                 End If
 
                 'if adding suffix , then , consider it 
                 If PublicVars.PDF_Suffix Then
-                    TargetFile = PublicVars.PDF_OutPutDirectory & "\" & "Compressed__" & LvItem.Text
+                    TargetFile = System.IO.Path.Combine(PublicVars.PDF_OutPutDirectory, "Compressed__" & LvItem.Text)
                 Else
-                    TargetFile = PublicVars.PDF_OutPutDirectory & "\" & LvItem.Text
+                    TargetFile = System.IO.Path.Combine(PublicVars.PDF_OutPutDirectory, LvItem.Text)
                 End If
             Else
                 If PublicVars.PDF_Suffix Then
-                    TargetFile = PublicVars.PDF_OutPutDirectory & "\" & "Compressed__" & LvItem.Text
+                    TargetFile = System.IO.Path.Combine(PublicVars.PDF_OutPutDirectory, "Compressed__" & LvItem.Text)
                 Else
-                    TargetFile = PublicVars.PDF_OutPutDirectory & "\" & LvItem.Text
+                    TargetFile = System.IO.Path.Combine(PublicVars.PDF_OutPutDirectory, LvItem.Text)
                 End If
             End If
 
@@ -494,7 +494,7 @@ Public Class MainFRM
             End If
             ' A missing destination only blocks the run when files are not saved beside their
             ' sources.
-            If PublicVars.PDF_OutPutDirectory Is Nothing Then
+            If PublicVars.PDF_OutPutDirectory = String.Empty Then
                 If PublicVars.PDF_SameSource = False Then
                     MsgBox("Select Destination path")
                     Return

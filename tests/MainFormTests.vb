@@ -5,6 +5,12 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub StartShowsRibbonListStatusAndLogo()
+        Dim started As MainFRM = Nothing
+        Assert.True(Answering(Sub(window)
+                                  started = CType(window, MainFRM)
+                                  window.Close()
+                              End Sub, Sub() Pdf_Compressor.My.MyApplication.Main({})))
+        Assert.NotNull(started)
         Using form = Open()
             Assert.Equal(0, form.MainRibbon.Top)
             Assert.Equal(form.MainRibbon.Bottom, form.SplitContainer1.Top)
