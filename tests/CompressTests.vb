@@ -41,7 +41,7 @@ Public Class CompressTests
     <Fact>
     Public Sub CompressBesideTheSourceWithSuffix()
         Dim folder = NewFolder()
-        Dim a = BigPdf(folder, "a.pdf"), b = BigPdf(folder, "b.pdf")
+        Dim a = BigPdf(folder, "a.pdf"), b = BigPdf(folder, "b (1.pdf")
         Dim size = New FileInfo(a).Length
         Using form = Open()
             AddFiles(form, a, b)
