@@ -1,6 +1,3 @@
-Imports System.IO
-Imports Pdf_Compressor
-
 Public Class MainFormTests
 
     <Fact>

@@ -1,5 +1,3 @@
-Imports Pdf_Compressor
-
 Public Class OptionsTests
 
     Private Function Preset(ByVal options As Pdf_Options, ByVal name As String) As RadioButton

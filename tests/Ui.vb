@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports Pdf_Compressor
-
 ''' <summary>
 ''' Drives the program's windows as a user does: opens the main form, clicks its ribbon buttons and
 ''' menu items, and answers the modal dialogs that a click opens.
