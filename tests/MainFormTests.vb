@@ -45,10 +45,11 @@ Public Class MainFormTests
         NewFiles(folder, "top.pdf", Path.Combine("sub", "one.pdf"), Path.Combine("sub", "deeper", "two.pdf"), Path.Combine("sub", "note.txt"))
         Using form = Open()
             Assert.True(Answering(PickFolder(folder), Sub() Click(form, form.btnAddFolders)))
+            Dim buttons = {form.BtnAddFiles, form.BtnClear, form.BtnStart, form.btnAddFolders}
             Assert.True(form.MainLoading.Visible)
-            Assert.All({form.BtnAddFiles, form.BtnClear, form.BtnStart, form.btnAddFolders}, Sub(b) Assert.False(Shown(form, b).Enabled))
+            Assert.All(buttons, Sub(b) Assert.False(Shown(form, b).Enabled))
             WaitFor(Function() Not form.MainLoading.Visible)
-            Assert.All({form.BtnAddFiles, form.BtnClear, form.BtnStart, form.btnAddFolders}, Sub(b) Assert.True(Shown(form, b).Enabled))
+            Assert.All(buttons, Sub(b) Assert.True(Shown(form, b).Enabled))
             Assert.Equal({"one.pdf", "top.pdf", "two.pdf"}, RowNames(form).OrderBy(Function(n) n))
         End Using
     End Sub
@@ -58,7 +59,7 @@ Public Class MainFormTests
         Dim files = NewFiles(NewFolder(), "a.pdf", "b.txt", "c.PDF")
         Using form = Open()
             Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, files), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-            GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.ListView_Pdf, {drop})
+            Raise(form.ListView_Pdf, "OnDragDrop", drop)
             Assert.Equal({"a.pdf"}, RowNames(form))
             Assert.Equal(files(0), form.ListView_Pdf.Items(0).SubItems(6).Text)
             Assert.Equal("1", form.lblFilesCount.Text)
@@ -108,7 +109,7 @@ Public Class MainFormTests
             Environment.CurrentDirectory = folder
             Try
                 Dim logoMark = Opener(Path.Combine(folder, "www.vendor-site.example"))
-                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.PictureBox1, {EventArgs.Empty})
+                Raise(form.PictureBox1, "OnClick", EventArgs.Empty)
                 WaitFor(Function() File.Exists(logoMark))
             Finally
                 Environment.CurrentDirectory = here

@@ -48,6 +48,13 @@ Module Ui
     End Sub
 
     ''' <summary>
+    ''' Raises a control's event through its protected On... method, as Windows Forms does.
+    ''' </summary>
+    Sub Raise(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
+    End Sub
+
+    ''' <summary>
     ''' Runs the action; the first modal window that it opens is handed to the answer, which must
     ''' close it. Returns whether a window opened.
     ''' </summary>
