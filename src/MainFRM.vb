@@ -68,18 +68,18 @@ Public Class MainFRM
             ' escaped. For example, C:\a(1).pdf becomes (C:\\a\(1\).pdf). The outer quotes keep a
             ' path with spaces as one argument.
             startInfo.Arguments = "-q -dNODISPLAY -dNOPAUSE -c " & """" & "(" & PdfFile.Replace("\", "\\").Replace("(", "\(").Replace(")", "\)") & ") (r) file runpdfbegin pdfpagecount = quit" & """"
-            Dim proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(startInfo)
-            Dim output2 As System.IO.StreamReader = proc.StandardOutput
-            If output2 IsNot Nothing Then
-                ' Only the first line is read. With -q there is no banner, so that line is the
-                ' count. Non-numeric text makes CInt throw, which is caught below.
-                Dim s = output2.ReadLine()
-                GetPageCount = CInt(s)
-            Else
-                GetPageCount = 0
-            End If
+            Using proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(startInfo)
+                Dim output2 As System.IO.StreamReader = proc.StandardOutput
+                If output2 IsNot Nothing Then
+                    ' Only the first line is read. With -q there is no banner, so that line is the
+                    ' count. Non-numeric text makes CInt throw, which is caught below.
+                    Dim s = output2.ReadLine()
+                    GetPageCount = CInt(s)
+                Else
+                    GetPageCount = 0
+                End If
 
-            proc.Dispose()
+            End Using
         Catch ex As Exception
             GetPageCount = 0
 
@@ -160,6 +160,10 @@ Public Class MainFRM
                 End If
             End If
 
+            ' Ghostscript empties its output file before it reads the source, so an output that is the
+            ' source itself (another folder set to the source's own, without the prefix) fails here.
+            If String.Equals(System.IO.Path.GetFullPath(TargetFile), System.IO.Path.GetFullPath(SourceFile), StringComparison.OrdinalIgnoreCase) Then Throw New System.IO.IOException("Output is the source file")
+
             ' gswin32c.exe -sDEVICE=pdfwrite  -dCompatibilityLevel=1.3 -dPDFSETTINGS=/screen 
             ' -dNOPAUSE -dQUIET -dBATCH  -sOutputFile=out.pdf in.pdf
             startInfo.Arguments = String.Format("-sDEVICE=pdfwrite -dCompatibilityLevel=1.4  " & _
@@ -170,6 +174,7 @@ Public Class MainFRM
             ' is judged only by the file checks that follow.
             Dim proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(startInfo)
             proc.WaitForExit()
+            proc.Dispose()
 
             ListView_Alter(LvItem, 5, "Verifing ...", 1)
             ' The existence of the output file is the only sign that Ghostscript wrote anything.
@@ -178,6 +183,7 @@ Public Class MainFRM
             Else
                 ListView_Alter(LvItem, 5, "Failed", 3)
                 num = num + 1
+                If PublicVars.PDF_OverWrt AndAlso Not System.IO.File.Exists(LvItem.SubItems(6).Text) Then My.Computer.FileSystem.RenameFile(SourceFile, LvItem.Text)
                 Return
             End If
 
@@ -264,10 +270,9 @@ Public Class MainFRM
             ListView_Alter(LvItem, 5, "Success", 2)
             ' calculate ratio , 
             Try
-                Dim difference As Integer = (SourceFileSize - newFileSize)
+                Dim difference As Long = (SourceFileSize - newFileSize)
                 ' For example, 1,000,000 bytes shrunk to 400,000 gives 600,000 * 100 / 1,000,000 =
-                ' 60 %. The Catch shows "- %" if this throws, for instance when difference * 100
-                ' passes Integer.MaxValue.
+                ' 60 %. The Catch shows "- %" if this throws.
                 Dim ratio As Integer = CInt((difference * 100) / SourceFileSize)
                 ListView_Alter(LvItem, 4, ratio & " %", 2)
             Catch
@@ -275,7 +280,10 @@ Public Class MainFRM
             End Try
 
         Catch ex As Exception
+            num = num + 1
             ListView_Alter(LvItem, 5, "Failed", 3)
+            ' An overwrite source that was renamed to __OLD gets its original name back.
+            If PublicVars.PDF_OverWrt AndAlso Not System.IO.File.Exists(LvItem.SubItems(6).Text) Then My.Computer.FileSystem.RenameFile(SourceFile, LvItem.Text)
         End Try
     End Sub
 
@@ -323,7 +331,8 @@ Public Class MainFRM
 
 
     ''' <summary>
-    ''' Empty until a folder is picked. btnAddFolders_Click scans nothing while it is empty.
+    ''' Empty until a folder is picked, and again when the dialog is cancelled. btnAddFolders_Click
+    ''' scans nothing while it is empty.
     ''' </summary>
     Dim folderPath As String = String.Empty
 
@@ -331,6 +340,8 @@ Public Class MainFRM
         Dim fd As New FolderBrowserDialog
         If fd.ShowDialog = Windows.Forms.DialogResult.OK Then
             folderPath = fd.SelectedPath
+        Else
+            folderPath = String.Empty
         End If
     End Sub
 
@@ -379,7 +390,7 @@ Public Class MainFRM
     End Sub
 
     ''' <summary>
-    ''' Re-enables the buttons disabled in btnAddFolders_Click.
+    ''' Re-enables the buttons disabled in btnAddFolders_Click and shows the new file count.
     ''' </summary>
     Private Sub BackgroundWorkerAddFolders_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerAddFolders.RunWorkerCompleted
         MainLoading.Visible = False
@@ -387,7 +398,7 @@ Public Class MainFRM
         BtnAddFiles.Enabled = True
         BtnStart.Enabled = True
         BtnClear.Enabled = True
-
+        lblFilesCount.Text = TotalFiles.ToString
     End Sub
 
     Private Sub btnAddFolders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddFolders.Click
@@ -563,27 +574,30 @@ Public Class MainFRM
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim strFiles As String() = CType(e.Data.GetData(DataFormats.FileDrop), String())
             For Each strFile As String In strFiles
+                ' A folder, or a file that cannot be read, is skipped without any message.
+                Try
+                    Dim TotalBytes As Long = My.Computer.FileSystem.GetFileInfo(strFile).Length
+                    TotalBytes = CInt(TotalBytes / 1024)
+                    Dim d As DateTime = My.Computer.FileSystem.GetFileInfo(strFile).CreationTime
+                    ' The extension is compared in lower case, so ".PDF" is added too.
+                    If My.Computer.FileSystem.GetFileInfo(strFile).Extension.ToLower = ".pdf" Then
+                        Dim List_Item As New ListViewItem
+                        List_Item.Text = System.IO.Path.GetFileName(strFile)
+                        Dim fif As New IO.FileInfo(strFile)
+                        List_Item.SubItems.Add("") 'pages
+                        List_Item.SubItems.Add(CInt(fif.Length / 1024).ToString & " KB")
+                        List_Item.SubItems.Add("") 'new size size
+                        List_Item.SubItems.Add("") 'ratio 
+                        List_Item.SubItems.Add("") 'status
+                        List_Item.SubItems.Add(strFile)
+                        List_Item.SubItems.Add("")
+                        List_Item.SubItems.Add(d.ToShortDateString)
+                        List_Item.ImageIndex = 0
+                        ListView_Pdf.Items.Add(List_Item)
+                    End If
+                Catch ex As Exception
 
-                Dim TotalBytes As Integer = My.Computer.FileSystem.GetFileInfo(strFile).Length
-                TotalBytes = CInt(TotalBytes / 1024)
-                Dim d As DateTime = My.Computer.FileSystem.GetFileInfo(strFile).CreationTime
-                ' This comparison is case-sensitive. Only ".pdf" in lower case is added.
-                If My.Computer.FileSystem.GetFileInfo(strFile).Extension = ".pdf" Then
-                    Dim List_Item As New ListViewItem
-                    List_Item.Text = System.IO.Path.GetFileName(strFile)
-                    Dim fif As New IO.FileInfo(strFile)
-                    List_Item.SubItems.Add("") 'pages
-                    List_Item.SubItems.Add(CInt(fif.Length / 1024).ToString & " KB")
-                    List_Item.SubItems.Add("") 'new size size
-                    List_Item.SubItems.Add("") 'ratio 
-                    List_Item.SubItems.Add("") 'status
-                    List_Item.SubItems.Add(strFile)
-                    List_Item.SubItems.Add("")
-                    List_Item.SubItems.Add(d.ToShortDateString)
-                    List_Item.ImageIndex = 0
-                    ListView_Pdf.Items.Add(List_Item)
-                End If
-
+                End Try
 
             Next
         End If

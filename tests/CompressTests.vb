@@ -59,12 +59,12 @@ Public Class CompressTests
     <Fact>
     Public Sub OverwriteReplacesTheSourceAndKeepsItWhenTheOutputIsBigger()
         Dim folder = NewFolder()
-        Dim big = BigPdf(folder, "big.pdf"), tiny = TinyPdf(folder, "tiny.pdf")
+        Dim big = BigPdf(folder, "big.pdf"), tiny = TinyPdf(folder, "tiny.pdf"), percent = TinyPdf(folder, "c 50%.pdf")
         Dim size = New FileInfo(big).Length, tinyText = File.ReadAllText(tiny)
         Using form = Open()
             PDF_OverWrt = True
             PDF_Suffix = False
-            AddFiles(form, big, tiny)
+            AddFiles(form, big, tiny, percent)
             Assert.True(Answering(Sub(box) Press(box, "No"), Sub() Click(form, form.BtnStart)))
             Assert.False(PDF_Running)
             Assert.True(Answering(Sub(box) Press(box, "Yes"), Sub() Click(form, form.BtnStart)))
@@ -74,7 +74,9 @@ Public Class CompressTests
             Assert.True(New FileInfo(big).Length < size)
             Assert.Equal("Failed To Compress (Size issue)", Cell(form, 1, 5))
             Assert.Equal(tinyText, File.ReadAllText(tiny))
-            Assert.Equal({"big.pdf", "tiny.pdf"}, Directory.GetFiles(folder).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(n) n))
+            ' Ghostscript writes no file for this name: the source gets its name back.
+            Assert.Equal("Failed", Cell(form, 2, 5))
+            Assert.Equal({"big.pdf", "c 50%.pdf", "tiny.pdf"}, Directory.GetFiles(folder).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(n) n))
         End Using
     End Sub
 
@@ -94,6 +96,11 @@ Public Class CompressTests
             Assert.Equal("Success", Cell(form, 0, 5))
             Assert.Equal(2, Directory.GetFiles(destination).Length)
             Assert.Equal({source}, Directory.GetFiles(folder))
+            Dim size = New FileInfo(source).Length
+            PDF_OutPutDirectory = folder
+            Compress(form)
+            Assert.Equal("Failed", Cell(form, 0, 5))
+            Assert.Equal(size, New FileInfo(source).Length)
         End Using
     End Sub
 

@@ -51,18 +51,27 @@ Public Class MainFormTests
             WaitFor(Function() Not form.MainLoading.Visible)
             Assert.All(buttons, Sub(b) Assert.True(Shown(form, b).Enabled))
             Assert.Equal({"one.pdf", "top.pdf", "two.pdf"}, RowNames(form).OrderBy(Function(n) n))
+            Assert.True(Answering(Sub(window) Press(window, "Cancel"), Sub() Click(form, form.btnAddFolders)))
+            WaitFor(Function() Not form.MainLoading.Visible)
+            Assert.Equal(3, form.ListView_Pdf.Items.Count)
         End Using
     End Sub
 
     <Fact>
     Public Sub DroppedPdfFilesAreListed()
-        Dim files = NewFiles(NewFolder(), "a.pdf", "b.txt", "c.PDF")
+        Dim folder = NewFolder()
+        Dim files = NewFiles(folder, "a.pdf", Path.Combine("folder.pdf", "x.pdf"), "b.txt", "c.PDF", "big.pdf")
+        files(1) = Path.GetDirectoryName(files(1))
+        Using big = File.OpenWrite(files(4))
+            big.SetLength(CLng(Integer.MaxValue) + 1)
+        End Using
         Using form = Open()
             Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, files), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
             Raise(form.ListView_Pdf, "OnDragDrop", drop)
-            Assert.Equal({"a.pdf"}, RowNames(form))
+            Assert.Equal({"a.pdf", "c.PDF", "big.pdf"}, RowNames(form))
             Assert.Equal(files(0), form.ListView_Pdf.Items(0).SubItems(6).Text)
-            Assert.Equal("1", form.lblFilesCount.Text)
+            Assert.Equal("2097152 KB", form.ListView_Pdf.Items(2).SubItems(2).Text)
+            Assert.Equal("3", form.lblFilesCount.Text)
         End Using
     End Sub
 
