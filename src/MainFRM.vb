@@ -69,11 +69,11 @@ Public Class MainFRM
             ' path with spaces as one argument.
             startInfo.Arguments = "-q -dNODISPLAY -dNOPAUSE -c " & """" & "(" & PdfFile.Replace("\", "\\").Replace("(", "\(").Replace(")", "\)") & ") (r) file runpdfbegin pdfpagecount = quit" & """"
             Using proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(startInfo)
-                Dim output2 As System.IO.StreamReader = proc.StandardOutput
-                If output2 IsNot Nothing Then
+                Dim output As System.IO.StreamReader = proc.StandardOutput
+                If output IsNot Nothing Then
                     ' Only the first line is read. With -q there is no banner, so that line is the
                     ' count. Non-numeric text makes CInt throw, which is caught below.
-                    Dim s = output2.ReadLine()
+                    Dim s = output.ReadLine()
                     GetPageCount = CInt(s)
                 Else
                     GetPageCount = 0
@@ -307,7 +307,7 @@ Public Class MainFRM
                     List_Item.Text = System.IO.Path.GetFileName(fil)
                     Dim fif As New IO.FileInfo(fil)
                     List_Item.SubItems.Add("") 'pages
-                    ' Integer division result rounded by CInt, which rounds halves to even. For
+                    ' The size in KB is rounded by CInt, which rounds halves to even. For
                     ' example, 1536 bytes gives 1.5, shown as 2 KB, and 2560 bytes gives 2.5,
                     ' shown as 2 KB.
                     List_Item.SubItems.Add(CInt(fif.Length / 1024).ToString & " KB")
@@ -576,8 +576,6 @@ Public Class MainFRM
             For Each strFile As String In strFiles
                 ' A folder, or a file that cannot be read, is skipped without any message.
                 Try
-                    Dim TotalBytes As Long = My.Computer.FileSystem.GetFileInfo(strFile).Length
-                    TotalBytes = CInt(TotalBytes / 1024)
                     Dim d As DateTime = My.Computer.FileSystem.GetFileInfo(strFile).CreationTime
                     ' The extension is compared in lower case, so ".PDF" is added too.
                     If My.Computer.FileSystem.GetFileInfo(strFile).Extension.ToLower = ".pdf" Then
@@ -618,7 +616,7 @@ Public Class MainFRM
         System.Diagnostics.Process.Start("www.vendor-site.example")
     End Sub
 
-    ' Delegate Step 1 : "Delegate" / define custom delegate
+    ' ListView_Alter hands each row update to the UI thread through this delegate.
     Private Delegate Sub UpdateDelegate()
 
 
