@@ -302,23 +302,7 @@ Public Class MainFRM
             For Each fil In OpenFileDialog1.FileNames
                 ' A file that cannot be read is skipped without any message.
                 Try
-                    Dim d As DateTime = My.Computer.FileSystem.GetFileInfo(fil).CreationTime
-                    Dim List_Item As New ListViewItem
-                    List_Item.Text = System.IO.Path.GetFileName(fil)
-                    Dim fif As New IO.FileInfo(fil)
-                    List_Item.SubItems.Add("") 'pages
-                    ' The size in KB is rounded by CInt, which rounds halves to even. For
-                    ' example, 1536 bytes gives 1.5, shown as 2 KB, and 2560 bytes gives 2.5,
-                    ' shown as 2 KB.
-                    List_Item.SubItems.Add(CInt(fif.Length / 1024).ToString & " KB")
-                    List_Item.SubItems.Add("") 'new size size
-                    List_Item.SubItems.Add("") 'ratio 
-                    List_Item.SubItems.Add("") 'status
-                    List_Item.SubItems.Add(fil)
-                    List_Item.SubItems.Add("")
-                    List_Item.SubItems.Add(d.ToShortDateString)
-                    List_Item.ImageIndex = 0
-                    ListView_Pdf.Items.Add(List_Item)
+                    AddNode(fil)
                 Catch ex As Exception
 
                 End Try
@@ -421,8 +405,8 @@ Public Class MainFRM
 
 
     ''' <summary>
-    ''' Called from the scan thread. It re-enters itself on the UI thread, and Invoke holds the scan
-    ''' until the row is added.
+    ''' Adds one file's row. From the scan thread it re-enters itself on the UI thread, and Invoke
+    ''' holds the scan until the row is added. AddFiles and the drop call it on the UI thread.
     ''' </summary>
     Private Sub AddNode(ByVal file As String)
         If Me.InvokeRequired Then
@@ -433,6 +417,8 @@ Public Class MainFRM
             List_Item.Text = System.IO.Path.GetFileName(file)
             Dim fif As New IO.FileInfo(file)
             List_Item.SubItems.Add("") 'pages
+            ' The size in KB is rounded by CInt, which rounds halves to even. For example, 1536
+            ' bytes gives 1.5, shown as 2 KB, and 2560 bytes gives 2.5, shown as 2 KB.
             List_Item.SubItems.Add(CInt(fif.Length / 1024).ToString & " KB")
             List_Item.SubItems.Add("") 'new size size
             List_Item.SubItems.Add("") 'ratio 
@@ -576,22 +562,9 @@ Public Class MainFRM
             For Each strFile As String In strFiles
                 ' A folder, or a file that cannot be read, is skipped without any message.
                 Try
-                    Dim d As DateTime = My.Computer.FileSystem.GetFileInfo(strFile).CreationTime
                     ' The extension is compared in lower case, so ".PDF" is added too.
                     If My.Computer.FileSystem.GetFileInfo(strFile).Extension.ToLower = ".pdf" Then
-                        Dim List_Item As New ListViewItem
-                        List_Item.Text = System.IO.Path.GetFileName(strFile)
-                        Dim fif As New IO.FileInfo(strFile)
-                        List_Item.SubItems.Add("") 'pages
-                        List_Item.SubItems.Add(CInt(fif.Length / 1024).ToString & " KB")
-                        List_Item.SubItems.Add("") 'new size size
-                        List_Item.SubItems.Add("") 'ratio 
-                        List_Item.SubItems.Add("") 'status
-                        List_Item.SubItems.Add(strFile)
-                        List_Item.SubItems.Add("")
-                        List_Item.SubItems.Add(d.ToShortDateString)
-                        List_Item.ImageIndex = 0
-                        ListView_Pdf.Items.Add(List_Item)
+                        AddNode(strFile)
                     End If
                 Catch ex As Exception
 
